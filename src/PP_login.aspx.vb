@@ -18,6 +18,7 @@ Imports System.Configuration
 
 Partial Class PP_Login
     Inherits System.Web.UI.Page
+    Implements System.Web.SessionState.IRequiresSessionState
     Private _genFun As New GenFunction
     Dim _portaUsrBll As New PortalUserBLL
     Dim _portalUsrDto As New PortalUserDto
@@ -71,6 +72,7 @@ Partial Class PP_Login
             _hospitalDto = hospitalBll.Retrieve(_crt).ElementAtOrDefault(0)
             Session("HoCode") = _hospitalDto.HospitalCode
             Dim InsCnt As String = "N"
+            If _portaUsrBll.GetInsuranceDetails(_portalUsrDto.PunCode).Rows.Count > 0 Then InsCnt = "Y"
             Dim dt As DataTable
             dt = New PortalUserBLL().GetPortalSettings("")
             If IsNothing(dt) = False Then
@@ -168,7 +170,7 @@ Partial Class PP_Login
                     Dim iSave As Boolean
                     Dim _portalIns As New PortalInsuranceDto
                     _portalIns.punslno = Session("PortalUserCode")
-                    _portalIns.US_CODE = Session("UserCode")
+                    _portalIns.US_CODE = Session("PortalUser")
                     _portalIns.PIC_CODE = ddlinsurance.SelectedValue.Trim
                     _portalIns.PPC_CODE = ddlnetwork.SelectedValue.Trim
                     _portalIns.Slno = ""
@@ -291,7 +293,7 @@ Partial Class PP_Login
         Dim dtPatient As DataTable
         Dim portalBLL As New PortalUserBLL
 
-        dtPatient = portalBLL.GetPolicy("")
+        dtPatient = portalBLL.GetPolicy(inscode)
         If dtPatient.Rows.Count > 0 Then
             ddlnetwork.DataSource = dtPatient
             ddlnetwork.DataTextField = "PPC_DESC"
@@ -346,7 +348,7 @@ Partial Class PP_Login
             strMessage = New PortalUserBLL().GetInsurancemessage("PATIENT PORTAL INSURANCE MESSAGE")
             divinsmsg.InnerText = strMessage
             _genFun.RunScript(Me, "ShowINSConfirmation();", False)
-            _genFun.RunScript(Me, "addins();", False)
+            _genFun.RunScript(Me, "addIns();", False)
             chkmsg.Checked = False
         End If
     End Sub
