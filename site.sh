@@ -15,6 +15,7 @@ install() {
     command -v nginx >/dev/null || missing+=(nginx)
     command -v mariadbd >/dev/null || missing+=(mariadb-server)
     command -v x86_64-w64-mingw32-windres >/dev/null || missing+=(binutils-mingw-w64-x86-64)
+    command -v curl >/dev/null || missing+=(curl)
     if [ ${#missing[@]} -gt 0 ]; then
         apt-get update -q
         DEBIAN_FRONTEND=noninteractive apt-get install -y -q "${missing[@]}"
@@ -63,11 +64,16 @@ stop() {
     fi
 }
 
-test() {
+run_tests() {
     trap stop EXIT
     start
     mariadb portal < tests/data.sql
     dotnet test tests/Tests.vbproj -nologo
 }
 
-"${1:?usage: ./site.sh start|stop|test}"
+case "${1:-}" in
+    start) start ;;
+    stop) stop ;;
+    test) run_tests ;;
+    *) echo "usage: ./site.sh start|stop|test" >&2; exit 2 ;;
+esac
