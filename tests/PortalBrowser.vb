@@ -35,6 +35,7 @@ Public Class PortalBrowser
         request.Headers.Add("X-MicrosoftAjax", "Delta=true")
         Dim delta As String = _client.Send(request).Content.ReadAsStringAsync().Result
         Scripts = ""
+        RedirectedTo = Nothing
         ' The answer is a run of length|type|id|content| entries.
         Dim pos As Integer = 0
         While pos < delta.Length
