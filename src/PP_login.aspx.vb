@@ -59,7 +59,6 @@ Partial Class PP_Login
                 Exit Sub
             End If
             Session.Add("Uname", txtUserName.Value.Trim)
-            Session.Add("Pwd", txtPassword.Value.Trim)
             _portalUsrDto = _portaUsrBll.ValidateUser(txtUserName.Value.Trim(), txtPassword.Value.Trim())
             Session.Add("PortalUserCode", _portalUsrDto.PunCode)
             Session.Add("PortalUserName", _portalUsrDto.UserName)
@@ -70,7 +69,7 @@ Partial Class PP_Login
             Dim _hospitalDto As HospitalDto
             Dim hospitalBll As New HospitalBLL
             _hospitalDto = hospitalBll.Retrieve(_crt).ElementAtOrDefault(0)
-            Session("HoCode") = _hospitalDto.HospitalCode
+            If Not IsNothing(_hospitalDto) Then Session("HoCode") = _hospitalDto.HospitalCode
             Dim InsCnt As String = "N"
             If _portaUsrBll.GetInsuranceDetails(_portalUsrDto.PunCode).Rows.Count > 0 Then InsCnt = "Y"
             Dim dt As DataTable
@@ -108,6 +107,8 @@ Partial Class PP_Login
             Else
                 Response.Redirect("PatientHome.aspx")
             End If
+        Catch ex As System.Threading.ThreadAbortException
+            ' Response.Redirect ends the request this way; the redirect is no error.
         Catch ex As Exception
             divMessage.InnerText = ex.Message
             divMessage.Style.Item("display") = "block"
@@ -149,6 +150,8 @@ Partial Class PP_Login
     Protected Sub btnClose_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.ServerClick
         Try
             Response.Redirect("PatientHome.aspx")
+        Catch ex As System.Threading.ThreadAbortException
+            ' Response.Redirect ends the request this way; the redirect is no error.
         Catch ex As Exception
             _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
         End Try
@@ -157,6 +160,8 @@ Partial Class PP_Login
     Protected Sub btnInsClose_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnInsClose.ServerClick
         Try
             Response.Redirect("PatientHome.aspx")
+        Catch ex As System.Threading.ThreadAbortException
+            ' Response.Redirect ends the request this way; the redirect is no error.
         Catch ex As Exception
             _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
         End Try
@@ -196,6 +201,9 @@ Partial Class PP_Login
             End If
 
         Catch ex As Exception
+            divinsmsg.InnerText = "Insurance not Updated"
+            _genFun.RunScript(Me, "ShowINSConfirmation();", False)
+            _genFun.RunScript(Me, "NonInsPatient();", False)
             _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
         End Try
 
@@ -338,6 +346,9 @@ Partial Class PP_Login
                 End If
             End If
         Catch ex As Exception
+            divinsuredmsg.InnerText = "Insurance not Updated"
+            _genFun.RunScript(Me, "$('#divinsuredmsg').show();", True)
+            _genFun.RunScript(Me, "hideIns();", False)
             _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
         End Try
     End Sub
