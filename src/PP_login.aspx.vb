@@ -38,9 +38,9 @@ Partial Class PP_Login
         fade = ConfigurationManager.AppSettings("PortalSlideAnimation")
         hdSlideAnimation.Value = fade
         If dtHoName.Rows.Count > 0 Then
-            titName.Text = (StrConv(dtHoName.Rows(0)("HospitalName").ToString(), VbStrConv.ProperCase) & " - Online Portal ")
+            titName.Text = StrConv(dtHoName.Rows(0)("HospitalName").ToString(), VbStrConv.ProperCase) & " - Online Portal "
         Else
-            titName.Text = (StrConv("Ellíder", VbStrConv.ProperCase) & " - Online Portal ")
+            titName.Text = StrConv("Ellíder", VbStrConv.ProperCase) & " - Online Portal "
         End If
         LoadFeatures()
     End Sub
@@ -112,13 +112,13 @@ Partial Class PP_Login
         Catch ex As Exception
             divMessage.InnerText = ex.Message
             divMessage.Style.Item("display") = "block"
-            _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
 
     Private Sub LoadFeatures()
 
-        Dim filepath, datencode, data As String
+        Dim filepath, datencode As String
         Dim fi As FileInfo
         Dim sr As StreamReader
         filepath = "../PP/html/LoginIntroduction.htm"
@@ -153,7 +153,7 @@ Partial Class PP_Login
         Catch ex As System.Threading.ThreadAbortException
             ' Response.Redirect ends the request this way; the redirect is no error.
         Catch ex As Exception
-            _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
 
     End Sub
@@ -163,7 +163,7 @@ Partial Class PP_Login
         Catch ex As System.Threading.ThreadAbortException
             ' Response.Redirect ends the request this way; the redirect is no error.
         Catch ex As Exception
-            _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
 
     End Sub
@@ -204,7 +204,7 @@ Partial Class PP_Login
             divinsmsg.InnerText = "Insurance not Updated"
             _genFun.RunScript(Me, "ShowINSConfirmation();", False)
             _genFun.RunScript(Me, "NonInsPatient();", False)
-            _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
 
     End Sub
@@ -244,7 +244,7 @@ Partial Class PP_Login
         Try
             _genFun.RunScript(Me, "hideIns();", False)
         Catch ex As Exception
-            _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
     Protected Sub ddlinsurance_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ddlinsurance.SelectedIndexChanged
@@ -349,13 +349,12 @@ Partial Class PP_Login
             divinsuredmsg.InnerText = "Insurance not Updated"
             _genFun.RunScript(Me, "$('#divinsuredmsg').show();", True)
             _genFun.RunScript(Me, "hideIns();", False)
-            _genFun.AddToLogFile(("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl), ex, "", "")
+            _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
     Protected Sub chkmsg_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkmsg.CheckedChanged
         If chkmsg.Checked Then
             Dim strMessage As String
-            Dim Uname As String = ""
             strMessage = New PortalUserBLL().GetInsurancemessage("PATIENT PORTAL INSURANCE MESSAGE")
             divinsmsg.InnerText = strMessage
             _genFun.RunScript(Me, "ShowINSConfirmation();", False)
