@@ -20,7 +20,7 @@ Partial Class PP_Login
     Inherits System.Web.UI.Page
     Implements System.Web.SessionState.IRequiresSessionState
     Private _genFun As New GenFunction
-    Dim _portaUsrBll As New PortalUserBLL
+    Dim _portalUsrBll As New PortalUserBLL
     Dim _portalUsrDto As New PortalUserDto
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If Not IsPostBack Then
@@ -59,7 +59,7 @@ Partial Class PP_Login
                 Exit Sub
             End If
             Session.Add("Uname", txtUserName.Value.Trim)
-            _portalUsrDto = _portaUsrBll.ValidateUser(txtUserName.Value.Trim(), txtPassword.Value.Trim())
+            _portalUsrDto = _portalUsrBll.ValidateUser(txtUserName.Value.Trim(), txtPassword.Value.Trim())
             Session.Add("PortalUserCode", _portalUsrDto.PunCode)
             Session.Add("PortalUserName", _portalUsrDto.UserName)
             Session.Add("PortalPatient", _portalUsrDto.PatientNo)
@@ -71,7 +71,7 @@ Partial Class PP_Login
             _hospitalDto = hospitalBll.Retrieve(_crt).ElementAtOrDefault(0)
             If Not IsNothing(_hospitalDto) Then Session("HoCode") = _hospitalDto.HospitalCode
             Dim InsCnt As String = "N"
-            If _portaUsrBll.GetInsuranceDetails(_portalUsrDto.PunCode).Rows.Count > 0 Then InsCnt = "Y"
+            If _portalUsrBll.GetInsuranceDetails(_portalUsrDto.PunCode).Rows.Count > 0 Then InsCnt = "Y"
             Dim dt As DataTable
             dt = New PortalUserBLL().GetPortalSettings("")
             If IsNothing(dt) = False Then
@@ -133,12 +133,12 @@ Partial Class PP_Login
         End If
     End Sub
     Private Sub FillInsurance()
-        Dim dtPatient As DataTable
+        Dim dtInsurance As DataTable
         Dim portalBLL As New PortalUserBLL
-        dtPatient = portalBLL.GetInsurance() 'TO fetch the hmo details
+        dtInsurance = portalBLL.GetInsurance() 'TO fetch the hmo details
         'PIC_CODE PIC_DESC
-        If dtPatient.Rows.Count > 0 Then
-            ddlinsurance.DataSource = dtPatient
+        If dtInsurance.Rows.Count > 0 Then
+            ddlinsurance.DataSource = dtInsurance
             ddlinsurance.DataTextField = "PIC_DESC"
             ddlinsurance.DataValueField = "PIC_CODE"
             ddlinsurance.DataBind()
@@ -217,19 +217,19 @@ Partial Class PP_Login
             rptinsurance.DataSource = dtIns
             rptinsurance.DataBind()
             'To fill checkboxes
-            Dim dtsluno As String
-            dtsluno = Portalbll.Getpicslno(Session("PortalUserCode").ToString()) 'To get selected sluno from portalusrinsurance table
+            Dim selectedSluno As String
+            selectedSluno = Portalbll.Getpicslno(Session("PortalUserCode").ToString()) 'To get selected sluno from portalusrinsurance table
             Dim n As Integer
-            If IsNothing(dtsluno) And IsDBNull(dtsluno) Then
+            If IsNothing(selectedSluno) And IsDBNull(selectedSluno) Then
                 n = 0
             Else
                 n = 1
             End If
-            If n = 1 And dtsluno <> "" Then
+            If n = 1 And selectedSluno <> "" Then
                 Dim s As Integer
                 With rptinsurance
                     For s = 0 To .Items.Count - 1
-                        If (CType(.Items(s).FindControl("hidpicslno"), HtmlInputHidden).Value.Trim() = dtsluno.Trim()) Then
+                        If (CType(.Items(s).FindControl("hidpicslno"), HtmlInputHidden).Value.Trim() = selectedSluno.Trim()) Then
                             CType(.Items(s).FindControl("chkRoWSelect"), CheckBox).Checked = True
                         End If
                     Next
@@ -298,12 +298,12 @@ Partial Class PP_Login
         _genFun.RunScript(Me, "addIns();", False)
     End Sub
     Private Sub FillPolicy(Optional ByVal inscode As String = "")
-        Dim dtPatient As DataTable
+        Dim dtPolicy As DataTable
         Dim portalBLL As New PortalUserBLL
 
-        dtPatient = portalBLL.GetPolicy(inscode)
-        If dtPatient.Rows.Count > 0 Then
-            ddlnetwork.DataSource = dtPatient
+        dtPolicy = portalBLL.GetPolicy(inscode)
+        If dtPolicy.Rows.Count > 0 Then
+            ddlnetwork.DataSource = dtPolicy
             ddlnetwork.DataTextField = "PPC_DESC"
             ddlnetwork.DataValueField = "PPC_CODE"
             ddlnetwork.DataBind()
