@@ -142,7 +142,7 @@ Partial Class PP_Login
             ddlinsurance.DataTextField = "PIC_DESC"
             ddlinsurance.DataValueField = "PIC_CODE"
             ddlinsurance.DataBind()
-            ddlinsurance.Items.Insert(0, New System.Web.UI.WebControls.ListItem("--Select Insurance--", 0))
+            ddlinsurance.Items.Insert(0, New ListItem("--Select Insurance--", 0))
             ddlinsurance.SelectedIndex = 0
         End If
 
@@ -229,7 +229,7 @@ Partial Class PP_Login
                 Dim s As Integer
                 With rptinsurance
                     For s = 0 To .Items.Count - 1
-                        If (CType(.Items(s).FindControl("hidpicslno"), HtmlInputHidden).Value.Trim() = selectedSluno.Trim()) Then
+                        If CType(.Items(s).FindControl("hidpicslno"), HtmlInputHidden).Value.Trim() = selectedSluno.Trim() Then
                             CType(.Items(s).FindControl("chkRoWSelect"), CheckBox).Checked = True
                         End If
                     Next
@@ -307,7 +307,7 @@ Partial Class PP_Login
             ddlnetwork.DataTextField = "PPC_DESC"
             ddlnetwork.DataValueField = "PPC_CODE"
             ddlnetwork.DataBind()
-            ddlnetwork.Items.Insert(0, New System.Web.UI.WebControls.ListItem("--Select Policy--", 0))
+            ddlnetwork.Items.Insert(0, New ListItem("--Select Policy--", 0))
             ddlnetwork.SelectedIndex = 0
             _genFun.RunScript(Me, "addIns();", False)
         End If
