@@ -1,4 +1,4 @@
-' The jobs of PP/Login.aspx (../shared/jobs.md), run against the site that `./site.sh test` starts with tests/data.sql loaded.
+' What PP/Login.aspx offers its users, run against the site that `./site.sh test` starts with tests/data.sql loaded.
 ' One class: its tests run one after another, and each that stores something uses a patient of its own.
 Public Class LoginPageTests
     Private Const AddInsuranceSaved As String = "Insurance Updated Successfully"
